@@ -1,4 +1,4 @@
-''' <summary>The form's own jobs: start, clock, day buttons, count and ring-length combos, SIRALA.</summary>
+''' <summary>The form's own jobs: start, clock, day buttons, count and ring-length combos, SIRALA, the links.</summary>
 Public Class FormTests
     Inherits FormTest
 
@@ -119,5 +119,23 @@ Public Class FormTests
 
         Assert.StartsWith("0 12 0 8 6 7 0", Lines("CUMARTESI"))
         Assert.Equal("08:30 12:00", Rows("PAZAR", 2))
+    End Sub
+
+    <Fact>
+    Public Sub Links_HandTheSupportAddressesToTheBrowser()
+        IO.File.WriteAllText(Dir & "/browser", "echo ""$1"" >>" & Heard)
+        IO.File.Delete(Heard)
+        Environment.SetEnvironmentVariable("BROWSER", "sh " & Dir & "/browser")
+        Open()
+        For Each link As LinkLabel In {C("LinkLabel1"), C("LinkLabel2")}
+            Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
+        Next
+        Dim until As Date = Now.AddSeconds(10)
+        Do Until (IO.File.Exists(Heard) AndAlso IO.File.ReadAllLines(Heard).Length = 2) Or Now > until
+            Threading.Thread.Sleep(100)
+        Loop
+
+        Assert.Contains("https://alvinix.com/destek-merkezi/", IO.File.ReadAllLines(Heard))
+        Assert.Contains("https://alvinix.com", IO.File.ReadAllLines(Heard))
     End Sub
 End Class
