@@ -135,7 +135,8 @@ Public Class FormTests
             Threading.Thread.Sleep(100)
         Loop
 
-        Assert.Contains("https://alvinix.com/destek-merkezi/", IO.File.ReadAllLines(Heard))
-        Assert.Contains("https://alvinix.com", IO.File.ReadAllLines(Heard))
+        Dim opened() As String = IO.File.ReadAllLines(Heard)
+        Assert.Contains("https://alvinix.com/destek-merkezi/", opened)
+        Assert.Contains("https://alvinix.com", opened)
     End Sub
 End Class
