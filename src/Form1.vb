@@ -1380,12 +1380,12 @@ Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' Rebuilds the port list on every call and selects the last port found, so any earlier choice
-    ''' is replaced. If listing fails or finds nothing, a message is shown. With more than five
-    ''' ports none is selected and COMPORT.Text stays empty, which makes both serial routines return
-    ''' early.
+    ''' Rebuilds the port list on every call and selects the last port found, unless the port
+    ''' chosen before is still listed, which stays selected. If listing fails or finds nothing, a
+    ''' message is shown and COMPORT.Text stays empty, which makes both serial routines return early.
     ''' </summary>
     Private Sub COMPORT_AYARLA()
+        Dim secili As String = COMPORT.Text
         COMPORT.Items.Clear()
         Dim Port As String
         Dim adet As Integer = 0
@@ -1421,6 +1421,12 @@ Public Class Form1
 
         If adet = 5 Then
             COMPORT.SelectedIndex = 4
+        End If
+        If adet > 5 Then
+            COMPORT.SelectedIndex = adet - 1
+        End If
+        If COMPORT.Items.Contains(secili) Then
+            COMPORT.SelectedItem = secili
         End If
     End Sub
 
@@ -1556,10 +1562,11 @@ Public Class Form1
 
 
         For j = 0 To 23
-            ' Only the weekday block is checked. A 255 in any of its hour or minute bytes is
-            ' treated as empty device memory. The method stops before opening any file, so the
+            ' Every day block is checked. A 255 in any of its hour or minute bytes is treated as
+            ' empty device memory. The method stops before opening any file, so the
             ' local day files keep their previous content.
-            If HICI_SAAT(j) = 255 Or HICI_DAK(j) = 255 Then
+            If HICI_SAAT(j) = 255 Or HICI_DAK(j) = 255 Or CUMA_SAAT(j) = 255 Or CUMA_DAK(j) = 255 Or _
+                CMRTS_SAAT(j) = 255 Or CMRTS_DAK(j) = 255 Or PAZAR_SAAT(j) = 255 Or PAZAR_DAK(j) = 255 Then
                 MsgBox("Bu cıhazın hafızası boş", , "İlk yukleme yapılmalı")
                 YUKLENIYOR.Visible = False
                 ProgressBar1.Visible = False
@@ -1844,12 +1851,13 @@ Public Class Form1
         ' Same 1.5 s spacing as before each day block.
         Threading.Thread.Sleep(1500)
         Dim yil As Integer
+        Dim simdi As Date = Now
 
-        yil = (Now.Year) - 2000
+        yil = (simdi.Year) - 2000
         ' One write carries hour, minute, second, day of week, month, day and year, one character
         ' each. DayOfWeek counts from Sunday = 0 to Saturday = 6. The year is sent as its offset
         ' from 2000 so it fits in one character.
-        SerialPort1.Write("DTA" & Chr(Now.Hour) & Chr(Now.Minute) & Chr(Now.Second) & Chr(Now.DayOfWeek) & Chr(Now.Month) & Chr(Now.Day) & Chr(yil))
+        SerialPort1.Write("DTA" & Chr(simdi.Hour) & Chr(simdi.Minute) & Chr(simdi.Second) & Chr(simdi.DayOfWeek) & Chr(simdi.Month) & Chr(simdi.Day) & Chr(yil))
     End Sub
 
     Private Sub SIRALA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SIRALA.Click
@@ -1884,10 +1892,10 @@ Public Class Form1
             HICI_DAK(x) = HICI_DAK_COMBO(x).SelectedIndex * 5
         Next
 
-        ' Exchange sort over all 24 rows, including rows beyond the bell count. Rows still at the
-        ' default 20:00 take part like any other.
-        For x = 1 To 24
-            For y = x + 1 To 24
+        ' Exchange sort over the rows up to the bell count. Rows beyond it keep their places, so
+        ' their default 20:00 cannot move ahead of a later bell.
+        For x = 1 To HICI_ZIL_ADET.SelectedIndex
+            For y = x + 1 To HICI_ZIL_ADET.SelectedIndex
                 If Zaman(x) > Zaman(y) Then
 
                     temp1 = Zaman(x)
@@ -1936,8 +1944,8 @@ Public Class Form1
             CUMA_DAK(x) = CUMA_DAK_COMBO(x).SelectedIndex * 5
         Next
 
-        For x = 1 To 24
-            For y = x + 1 To 24
+        For x = 1 To CUMA_ZIL_ADET.SelectedIndex
+            For y = x + 1 To CUMA_ZIL_ADET.SelectedIndex
                 If Zaman(x) > Zaman(y) Then
 
                     temp1 = Zaman(x)
@@ -1987,8 +1995,8 @@ Public Class Form1
             CMRTS_DAK(x) = CUMARTESI_DAK_COMBO(x).SelectedIndex * 5
         Next
 
-        For x = 1 To 24
-            For y = x + 1 To 24
+        For x = 1 To CMRTS_ZIL_ADET.SelectedIndex
+            For y = x + 1 To CMRTS_ZIL_ADET.SelectedIndex
                 If Zaman(x) > Zaman(y) Then
 
                     temp1 = Zaman(x)
@@ -2038,8 +2046,8 @@ Public Class Form1
             PAZAR_DAK(x) = PAZAR_DAK_COMBO(x).SelectedIndex * 5
         Next
 
-        For x = 1 To 24
-            For y = x + 1 To 24
+        For x = 1 To PAZAR_ZIL_ADET.SelectedIndex
+            For y = x + 1 To PAZAR_ZIL_ADET.SelectedIndex
                 If Zaman(x) > Zaman(y) Then
 
                     temp1 = Zaman(x)

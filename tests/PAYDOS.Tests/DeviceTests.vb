@@ -64,6 +64,22 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
+    Public Sub Read_FromADeviceWithOnlyTheWeekdayLoadedKeepsTheFiles()
+        WriteDay("CUMA", 1, "08:00")
+        Dim before As String = Lines("CUMA")
+        ' A device that holds only the weekday block (24 rows of 08:00): 255 in the other days.
+        IO.File.WriteAllText(Dir & "/partial", "head -c136 >/dev/null; printf '\10\0%.0s' $(seq 24)" & _
+            "; for b in 1 2 3; do head -c4 >/dev/null; printf '\377%.0s' $(seq 48); done" & _
+            "; head -c4 >/dev/null; printf '\4\1%.0s' 1 2 3 4; cat >/dev/null")
+        Plug("sh " & Dir & "/partial")
+        Open()
+
+        Assert.Equal("İlk yukleme yapılmalı|", Answering(Sub() Click("Button2")))
+        Assert.Equal(before, Lines("CUMA"))
+        Assert.Equal("08:00", Rows("CUMA", 1))
+    End Sub
+
+    <Fact>
     Public Sub Read_FromASilentDeviceTimesOutAndKeepsTheFiles()
         WriteDay("CUMA", 1, "08:00")
         Dim before As String = Lines("CUMA")
@@ -82,5 +98,18 @@ Public Class DeviceTests
 
         Assert.Equal({Environment.GetEnvironmentVariable("PAYDOS_TTY")}, CType(C("COMPORT"), ComboBox).Items.Cast(Of String)())
         Assert.Equal(Environment.GetEnvironmentVariable("PAYDOS_TTY"), C("COMPORT").Text)
+
+        ' With a second port listed, the user's choice of the one that is not last stays.
+        IO.File.Create("/dev/ttyUSB9").Close()
+        Try
+            Raise(C("COMPORT"), "OnDropDownClosed", EventArgs.Empty)
+            C("COMPORT").SelectedIndex = 0
+            Dim chosen As String = C("COMPORT").Text
+            Raise(C("COMPORT"), "OnDropDownClosed", EventArgs.Empty)
+            Assert.Equal(2, CType(C("COMPORT"), ComboBox).Items.Count)
+            Assert.Equal(chosen, C("COMPORT").Text)
+        Finally
+            IO.File.Delete("/dev/ttyUSB9")
+        End Try
     End Sub
 End Class

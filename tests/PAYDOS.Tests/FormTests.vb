@@ -107,6 +107,11 @@ Public Class FormTests
         Assert.Equal("08:30 10:15 12:00", Rows("HICI", 3))
         Assert.StartsWith("3 8 6 10 3 12 0 20 0", Lines("HAFTAICI"))
         Assert.Equal("09:40 13:00", Rows("CUMA", 2))
+
+        C("HICI_ZIL_ADET").SelectedIndex = 4
+        SetRow(f.HICI_SAAT_COMBO(4), f.HICI_DAK_COMBO(4), "21:00")
+        Click("SIRALA")
+        Assert.Equal("08:30 10:15 12:00 21:00", Rows("HICI", 4))
     End Sub
 
     <Fact>
