@@ -823,7 +823,7 @@ Public Class Form1
 
             End With
             LBL.ForeColor = Color.Black
-            CT_DAK_LABEL(v) = LBL
+            CT_SAAT_LABEL(v) = LBL
             CUMARTESI_GROUPBOX.Controls.Add(LBL)
 
             t = t + 140
@@ -840,7 +840,7 @@ Public Class Form1
 
             End With
             LBL.ForeColor = Color.Black
-            CT_SAAT_LABEL(v) = LBL
+            CT_DAK_LABEL(v) = LBL
             CUMARTESI_GROUPBOX.Controls.Add(LBL)
 
             t = t + 140
