@@ -1130,7 +1130,7 @@ Public Class Form1
 
 
         Dim LBLC As New Label
-        LBLC.Name = "H_TATIL"
+        LBLC.Name = "P_TATIL"
         LBLC.Text = "PAZAR TATİL"
         With LBLC
             .Location = New Point(40, 95)
