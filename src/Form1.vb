@@ -448,22 +448,22 @@ Public Class Form1
         Me.Controls.Add(HICI_GROUPBOX)
 
 
-        Dim X As Integer
-        Dim Y As Integer
-        Dim Z As Integer
-        Dim w As Integer
+        Dim SIRA_X As Integer
+        Dim SAAT_X As Integer
+        Dim SATIR_Y As Integer
+        Dim SATIR_ARASI As Integer
         Dim v As Integer
-        Dim t As Integer
-        Dim u As Integer
+        Dim BASLIK_X As Integer
+        Dim BASLIK_Y As Integer
 
 
-        X = 15
-        Y = 30
-        Z = 40
-        w = 35
+        SIRA_X = 15
+        SAAT_X = 30
+        SATIR_Y = 40
+        SATIR_ARASI = 35
         v = 0
-        t = 30
-        u = 25
+        BASLIK_X = 30
+        BASLIK_Y = 25
         Dim j As Integer
 
         j = 1
@@ -474,7 +474,7 @@ Public Class Form1
             LBL.Text = "SAAT"
             LBL.Name = "H_SAAT_LABEL" & v.ToString
             With LBL
-                .Location = New Point(t, u)
+                .Location = New Point(BASLIK_X, BASLIK_Y)
                 .AutoSize = True
 
             End With
@@ -482,16 +482,16 @@ Public Class Form1
             H_SAAT_LABEL(v) = LBL
             HICI_GROUPBOX.Controls.Add(LBL)
 
-            t = t + 140
+            BASLIK_X = BASLIK_X + 140
 
         Next
-        t = 75
+        BASLIK_X = 75
         For v = 1 To 3
             Dim LBL As New Label
             LBL.Text = "DAKIKA"
             LBL.Name = "H_DAK_LABEL" & v.ToString
             With LBL
-                .Location = New Point(t, u)
+                .Location = New Point(BASLIK_X, BASLIK_Y)
                 .AutoSize = True
 
             End With
@@ -499,7 +499,7 @@ Public Class Form1
             H_DAK_LABEL(v) = LBL
             HICI_GROUPBOX.Controls.Add(LBL)
 
-            t = t + 140
+            BASLIK_X = BASLIK_X + 140
 
         Next
 
@@ -524,14 +524,14 @@ Public Class Form1
 
                 If sira < 10 Then
                     With lbl
-                        .Location = New Point(X - 13, Z + 8)
+                        .Location = New Point(SIRA_X - 13, SATIR_Y + 8)
 
                     End With
                 End If
 
                 If sira >= 10 Then
                     With lbl
-                        .Location = New Point(X - 13, Z + 8)
+                        .Location = New Point(SIRA_X - 13, SATIR_Y + 8)
 
                     End With
                 End If
@@ -543,7 +543,7 @@ Public Class Form1
                 Dim SAAT_CMBO_BOX As New ComboBox
                 SAAT_CMBO_BOX.Name = "HICI_SAAT" & sira.ToString
                 With SAAT_CMBO_BOX
-                    .Location = New Point(Y, Z)
+                    .Location = New Point(SAAT_X, SATIR_Y)
 
                 End With
 
@@ -557,7 +557,7 @@ Public Class Form1
                 Dim DAK_CMBO_BOX As New ComboBox
                 DAK_CMBO_BOX.Name = "HICI_DAK" & sira.ToString
                 With DAK_CMBO_BOX
-                    .Location = New Point(Y + 50, Z)
+                    .Location = New Point(SAAT_X + 50, SATIR_Y)
 
                 End With
 
@@ -569,13 +569,13 @@ Public Class Form1
                 HICI_GROUPBOX.Controls.Add(DAK_CMBO_BOX)
 
 
-                Z = Z + w
+                SATIR_Y = SATIR_Y + SATIR_ARASI
 
 
             Next
-            X = X + 140
-            Y = Y + 140
-            Z = 40
+            SIRA_X = SIRA_X + 140
+            SAAT_X = SAAT_X + 140
+            SATIR_Y = 40
 
             j = j + 8
         Next
@@ -625,22 +625,22 @@ Public Class Form1
         Me.Controls.Add(GBX)
 
 
-        Dim X As Integer
-        Dim Y As Integer
-        Dim Z As Integer
-        Dim w As Integer
+        Dim SIRA_X As Integer
+        Dim SAAT_X As Integer
+        Dim SATIR_Y As Integer
+        Dim SATIR_ARASI As Integer
         Dim v As Integer
-        Dim t As Integer
-        Dim u As Integer
+        Dim BASLIK_X As Integer
+        Dim BASLIK_Y As Integer
 
 
-        X = 15
-        Y = 30
-        Z = 40
-        w = 35
+        SIRA_X = 15
+        SAAT_X = 30
+        SATIR_Y = 40
+        SATIR_ARASI = 35
         v = 0
-        t = 30
-        u = 25
+        BASLIK_X = 30
+        BASLIK_Y = 25
         Dim j As Integer
 
         j = 1
@@ -649,7 +649,7 @@ Public Class Form1
             LBL.Text = "SAAT"
             LBL.Name = "C_SAAT_LABEL" & v.ToString
             With LBL
-                .Location = New Point(t, u)
+                .Location = New Point(BASLIK_X, BASLIK_Y)
                 .AutoSize = True
 
             End With
@@ -657,16 +657,16 @@ Public Class Form1
             C_SAAT_LABEL(v) = LBL
             CUMA_GROUPBOX.Controls.Add(LBL)
 
-            t = t + 140
+            BASLIK_X = BASLIK_X + 140
 
         Next
-        t = 75
+        BASLIK_X = 75
         For v = 1 To 3
             Dim LBL As New Label
             LBL.Text = "DAKIKA"
             LBL.Name = "C_DAK_LABEL" & v.ToString
             With LBL
-                .Location = New Point(t, u)
+                .Location = New Point(BASLIK_X, BASLIK_Y)
                 .AutoSize = True
 
             End With
@@ -674,7 +674,7 @@ Public Class Form1
             C_DAK_LABEL(v) = LBL
             CUMA_GROUPBOX.Controls.Add(LBL)
 
-            t = t + 140
+            BASLIK_X = BASLIK_X + 140
 
         Next
 
@@ -696,14 +696,14 @@ Public Class Form1
 
                 If sira < 10 Then
                     With lbl
-                        .Location = New Point(X - 13, Z + 8)
+                        .Location = New Point(SIRA_X - 13, SATIR_Y + 8)
 
                     End With
                 End If
 
                 If sira >= 10 Then
                     With lbl
-                        .Location = New Point(X - 13, Z + 8)
+                        .Location = New Point(SIRA_X - 13, SATIR_Y + 8)
 
                     End With
                 End If
@@ -715,7 +715,7 @@ Public Class Form1
                 Dim SAAT_CMBO_BOX As New ComboBox
                 SAAT_CMBO_BOX.Name = "CUMA_SAAT" & sira.ToString
                 With SAAT_CMBO_BOX
-                    .Location = New Point(Y, Z)
+                    .Location = New Point(SAAT_X, SATIR_Y)
 
                 End With
 
@@ -729,7 +729,7 @@ Public Class Form1
                 Dim DAK_CMBO_BOX As New ComboBox
                 DAK_CMBO_BOX.Name = "CUMA_DAK" & sira.ToString
                 With DAK_CMBO_BOX
-                    .Location = New Point(Y + 50, Z)
+                    .Location = New Point(SAAT_X + 50, SATIR_Y)
 
                 End With
 
@@ -741,13 +741,13 @@ Public Class Form1
                 CUMA_GROUPBOX.Controls.Add(DAK_CMBO_BOX)
 
 
-                Z = Z + w
+                SATIR_Y = SATIR_Y + SATIR_ARASI
 
 
             Next
-            X = X + 140
-            Y = Y + 140
-            Z = 40
+            SIRA_X = SIRA_X + 140
+            SAAT_X = SAAT_X + 140
+            SATIR_Y = 40
 
             j = j + 8
         Next
@@ -794,22 +794,22 @@ Public Class Form1
         Me.Controls.Add(GBX)
 
 
-        Dim X As Integer
-        Dim Y As Integer
-        Dim Z As Integer
-        Dim w As Integer
+        Dim SIRA_X As Integer
+        Dim SAAT_X As Integer
+        Dim SATIR_Y As Integer
+        Dim SATIR_ARASI As Integer
         Dim v As Integer
-        Dim t As Integer
-        Dim u As Integer
+        Dim BASLIK_X As Integer
+        Dim BASLIK_Y As Integer
 
 
-        X = 15
-        Y = 30
-        Z = 40
-        w = 35
+        SIRA_X = 15
+        SAAT_X = 30
+        SATIR_Y = 40
+        SATIR_ARASI = 35
         v = 0
-        t = 30
-        u = 25
+        BASLIK_X = 30
+        BASLIK_Y = 25
         Dim j As Integer
 
         j = 1
@@ -818,7 +818,7 @@ Public Class Form1
             LBL.Text = "SAAT"
             LBL.Name = "CT_SAAT_LABEL" & v.ToString
             With LBL
-                .Location = New Point(t, u)
+                .Location = New Point(BASLIK_X, BASLIK_Y)
                 .AutoSize = True
 
             End With
@@ -826,16 +826,16 @@ Public Class Form1
             CT_SAAT_LABEL(v) = LBL
             CUMARTESI_GROUPBOX.Controls.Add(LBL)
 
-            t = t + 140
+            BASLIK_X = BASLIK_X + 140
 
         Next
-        t = 75
+        BASLIK_X = 75
         For v = 1 To 3
             Dim LBL As New Label
             LBL.Text = "DAKIKA"
             LBL.Name = "CT_DAK_LABEL" & v.ToString
             With LBL
-                .Location = New Point(t, u)
+                .Location = New Point(BASLIK_X, BASLIK_Y)
                 .AutoSize = True
 
             End With
@@ -843,7 +843,7 @@ Public Class Form1
             CT_DAK_LABEL(v) = LBL
             CUMARTESI_GROUPBOX.Controls.Add(LBL)
 
-            t = t + 140
+            BASLIK_X = BASLIK_X + 140
 
         Next
 
@@ -865,14 +865,14 @@ Public Class Form1
 
                 If sira < 10 Then
                     With lbl
-                        .Location = New Point(X - 13, Z + 8)
+                        .Location = New Point(SIRA_X - 13, SATIR_Y + 8)
 
                     End With
                 End If
 
                 If sira >= 10 Then
                     With lbl
-                        .Location = New Point(X - 13, Z + 8)
+                        .Location = New Point(SIRA_X - 13, SATIR_Y + 8)
 
                     End With
                 End If
@@ -884,7 +884,7 @@ Public Class Form1
                 Dim SAAT_CMBO_BOX As New ComboBox
                 SAAT_CMBO_BOX.Name = "CUMARTESI_SAAT" & sira.ToString
                 With SAAT_CMBO_BOX
-                    .Location = New Point(Y, Z)
+                    .Location = New Point(SAAT_X, SATIR_Y)
 
                 End With
 
@@ -898,7 +898,7 @@ Public Class Form1
                 Dim DAK_CMBO_BOX As New ComboBox
                 DAK_CMBO_BOX.Name = "CUMARTESI_DAK" & sira.ToString
                 With DAK_CMBO_BOX
-                    .Location = New Point(Y + 50, Z)
+                    .Location = New Point(SAAT_X + 50, SATIR_Y)
 
                 End With
 
@@ -910,13 +910,13 @@ Public Class Form1
                 CUMARTESI_GROUPBOX.Controls.Add(DAK_CMBO_BOX)
 
 
-                Z = Z + w
+                SATIR_Y = SATIR_Y + SATIR_ARASI
 
 
             Next
-            X = X + 140
-            Y = Y + 140
-            Z = 40
+            SIRA_X = SIRA_X + 140
+            SAAT_X = SAAT_X + 140
+            SATIR_Y = 40
 
             j = j + 8
         Next
@@ -979,22 +979,22 @@ Public Class Form1
         Me.Controls.Add(GBX)
 
 
-        Dim X As Integer
-        Dim Y As Integer
-        Dim Z As Integer
-        Dim w As Integer
+        Dim SIRA_X As Integer
+        Dim SAAT_X As Integer
+        Dim SATIR_Y As Integer
+        Dim SATIR_ARASI As Integer
         Dim v As Integer
-        Dim t As Integer
-        Dim u As Integer
+        Dim BASLIK_X As Integer
+        Dim BASLIK_Y As Integer
 
 
-        X = 15
-        Y = 30
-        Z = 40
-        w = 35
+        SIRA_X = 15
+        SAAT_X = 30
+        SATIR_Y = 40
+        SATIR_ARASI = 35
         v = 0
-        t = 30
-        u = 25
+        BASLIK_X = 30
+        BASLIK_Y = 25
         Dim j As Integer
 
         j = 1
@@ -1003,7 +1003,7 @@ Public Class Form1
             LBL.Text = "SAAT"
             LBL.Name = "P_SAAT_LABEL" & v.ToString
             With LBL
-                .Location = New Point(t, u)
+                .Location = New Point(BASLIK_X, BASLIK_Y)
                 .AutoSize = True
 
             End With
@@ -1011,16 +1011,16 @@ Public Class Form1
             P_SAAT_LABEL(v) = LBL
             PAZAR_GROUPBOX.Controls.Add(LBL)
 
-            t = t + 140
+            BASLIK_X = BASLIK_X + 140
 
         Next
-        t = 75
+        BASLIK_X = 75
         For v = 1 To 3
             Dim LBL As New Label
             LBL.Text = "DAKIKA"
             LBL.Name = "P_DAK_LABEL" & v.ToString
             With LBL
-                .Location = New Point(t, u)
+                .Location = New Point(BASLIK_X, BASLIK_Y)
                 .AutoSize = True
 
             End With
@@ -1028,7 +1028,7 @@ Public Class Form1
             P_DAK_LABEL(v) = LBL
             PAZAR_GROUPBOX.Controls.Add(LBL)
 
-            t = t + 140
+            BASLIK_X = BASLIK_X + 140
 
         Next
 
@@ -1050,14 +1050,14 @@ Public Class Form1
 
                 If sira < 10 Then
                     With lbl
-                        .Location = New Point(X - 13, Z + 8)
+                        .Location = New Point(SIRA_X - 13, SATIR_Y + 8)
 
                     End With
                 End If
 
                 If sira >= 10 Then
                     With lbl
-                        .Location = New Point(X - 13, Z + 8)
+                        .Location = New Point(SIRA_X - 13, SATIR_Y + 8)
 
                     End With
                 End If
@@ -1069,7 +1069,7 @@ Public Class Form1
                 Dim SAAT_CMBO_BOX As New ComboBox
                 SAAT_CMBO_BOX.Name = "PAZAR_SAAT" & sira.ToString
                 With SAAT_CMBO_BOX
-                    .Location = New Point(Y, Z)
+                    .Location = New Point(SAAT_X, SATIR_Y)
 
                 End With
 
@@ -1083,7 +1083,7 @@ Public Class Form1
                 Dim DAK_CMBO_BOX As New ComboBox
                 DAK_CMBO_BOX.Name = "PAZAR_DAK" & sira.ToString
                 With DAK_CMBO_BOX
-                    .Location = New Point(Y + 50, Z)
+                    .Location = New Point(SAAT_X + 50, SATIR_Y)
 
                 End With
 
@@ -1095,13 +1095,13 @@ Public Class Form1
                 PAZAR_GROUPBOX.Controls.Add(DAK_CMBO_BOX)
 
 
-                Z = Z + w
+                SATIR_Y = SATIR_Y + SATIR_ARASI
 
 
             Next
-            X = X + 140
-            Y = Y + 140
-            Z = 40
+            SIRA_X = SIRA_X + 140
+            SAAT_X = SAAT_X + 140
+            SATIR_Y = 40
 
             j = j + 8
         Next
