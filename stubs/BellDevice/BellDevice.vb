@@ -76,9 +76,9 @@ Module BellDevice
                     End If
                     n = n + 1
                 Else
-                    Dim z(6) As Integer
+                    Dim zaman(6) As Integer
                     For i = 0 To 6
-                        z(i) = Oku()
+                        zaman(i) = Oku()
                     Next
                     For g = 0 To 3
                         Console.Error.Write(GUNLER(g) & " ADET " & ADET(g) & " SURE " & SURE(g) & ":")
@@ -87,8 +87,8 @@ Module BellDevice
                         Next
                         Console.Error.WriteLine()
                     Next
-                    Console.Error.WriteLine("SAAT " & Format(z(0), "00") & ":" & Format(z(1), "00") & ":" & Format(z(2), "00") & _
-                        " GUN " & z(3) & " TARIH " & Format(z(5), "00") & "." & Format(z(4), "00") & "." & (2000 + z(6)))
+                    Console.Error.WriteLine("SAAT " & Format(zaman(0), "00") & ":" & Format(zaman(1), "00") & ":" & Format(zaman(2), "00") & _
+                        " GUN " & zaman(3) & " TARIH " & Format(zaman(5), "00") & "." & Format(zaman(4), "00") & "." & (2000 + zaman(6)))
                 End If
             End If
         Loop
